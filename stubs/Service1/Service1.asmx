@@ -1,0 +1,1 @@
+<%@ WebService Class="Service1Host.Service1, Service1Host" %>
