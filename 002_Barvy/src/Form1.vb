@@ -133,6 +133,7 @@ Public Class Form1
     End Sub
 
     Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
+        Test(Me.Button14)
         If akce = False Then
             Button14.BackColor = CType(a, System.Drawing.Color)
             ' k1 is the place from 1 to 8 and k2 is the sign. The first four places count as "+",
@@ -327,7 +328,7 @@ Public Class Form1
         Dim s2 As String = " "
         Form11.Show()
         Form11.RichTextBox1.AppendText("Jméno: " + (InputBox("Napiš jméno!")))
-        For i = 0 To Pocet_radku
+        For i = 0 To CType(Pocet_radku - 1, Byte)
             ' Pads each word with dots to a fixed width. p + 1 dots plus two spaces make word and
             ' padding 53 characters, so a 10-letter word gets 41 dots. A word longer than 50
             ' characters makes p negative, and the Byte assignment throws.
@@ -342,7 +343,7 @@ Public Class Form1
             System.Diagnostics.Debug.Write(p.ToString + " ")
             ' The result is read from the grid cell, so evaluation must have filled the grid
             ' before printing.
-            Form11.RichTextBox1.AppendText(vbCr + PoleBarev(i, 0).k3 + s2 + Trim(CType(DataGrid1.Item(i, 1), String)))
+            Form11.RichTextBox1.AppendText(vbCrLf + PoleBarev(i, 0).k3 + s2 + Trim(CType(DataGrid1.Item(i, 1), String)))
         Next
     End Sub
 
@@ -364,7 +365,7 @@ Public Class Form1
         s(3) = s1.Replace("'", "''")
         s(4) = "',"
         s1 = String.Concat(s)
-        For b = 0 To Pocet_radku
+        For b = 0 To Pocet_radku - 1
             s1 = s1 & "'" & Trim(PoleBarev1(b, 0).k4) & "',"
         Next
         ' Drops the trailing comma and closes the list. With results "+ 6" and "-+ 14" the
