@@ -1,6 +1,4 @@
 Imports System.Drawing
-Imports System.Text.RegularExpressions
-Imports MojePripojeniNet.N1
 Imports Barvy
 
 ' Barvy's forms as the program joins them, over the Service1 stand-in.

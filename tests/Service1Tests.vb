@@ -1,5 +1,4 @@
 Imports System.Web.Services.Protocols
-Imports MojePripojeniNet.N1
 Imports Barvy.cz.quavitec.ped.boss
 
 <Collection("Sluzba")>
