@@ -11,10 +11,23 @@ Public Class MojePripojeniTests
     End Sub
 
     <Fact>
+    Public Sub AFailedQueryClosesTheConnectionForTheNextOne()
+        Dim db As String = Tabulka()
+        Dim data As DataSet = Nothing
+        knihovna.SQL = "SELECT * FROM Chybi;"
+        Assert.ThrowsAny(Of Exception)(Sub() knihovna.spojení(db, data))
+        knihovna.SQL = "SELECT A FROM T;"
+        knihovna.spojení(db, data)
+        Assert.Equal(1, data.Tables(0).Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub VlozRadekBindsTheValuesAsParameters()
         Dim db As String = Tabulka()
         MojePripojení.VlozRadek(db, "T", "O'Brien", 2)
         Assert.Equal(1, Cti(db, "SELECT * FROM T WHERE A = 'O''Brien' AND B = 2;").Rows.Count)
+        MojePripojení.VlozRadek(db, "T", Nothing, 3)
+        Assert.Equal(1, Cti(db, "SELECT * FROM T WHERE A IS NULL AND B = 3;").Rows.Count)
     End Sub
 
     <Fact>

@@ -49,20 +49,24 @@ Public Class MojePripojení
 
         If VB.Len(JmenoDatabaze) < 1 Then
             MsgBox("Špatné jmeno databaze nebo databaze neexzistuje")
+            Exit Sub
         End If
 
         If VB.Len(vSQL) < 1 Then
             MsgBox("Není zadán SQL dotaz")
+            Exit Sub
         End If
 
         OleDbConnection1.ConnectionString = ConnectionString
         OleDbConnection1.Open()
-
-        OleDbCommand1.CommandText = vSQL
-        OleDbCommand1.Connection = OleDbConnection1
-        OleDbDataAdapter1.SelectCommand = OleDbCommand1
-        OleDbDataAdapter1.Fill(mDataSet)
-        OleDbConnection1.Close()
+        Try
+            OleDbCommand1.CommandText = vSQL
+            OleDbCommand1.Connection = OleDbConnection1
+            OleDbDataAdapter1.SelectCommand = OleDbCommand1
+            OleDbDataAdapter1.Fill(mDataSet)
+        Finally
+            OleDbConnection1.Close()
+        End Try
     End Sub
 
     Public Shared Sub VlozRadek(ByVal JmenoDatabaze As String, ByVal Tabulka1 As String, ByVal ParamArray Hodnota() As Object)
@@ -84,7 +88,7 @@ Public Class MojePripojení
         Dim Spoj As New OleDb.OleDbConnection(Tex)
 
         Try
-            While Hodnota(s) IsNot Nothing
+            While s < Hodnota.Length
                 s += 1
             End While
         Catch
@@ -100,14 +104,14 @@ Public Class MojePripojení
 
         For i = 0 To s - 1
 
-            HodnotaStr(i) = Hodnota(i).GetType.ToString
+            HodnotaStr(i) = Hodnota(i)?.GetType.ToString
 
             ' získáme datový typ proměnné
-            If Hodnota(i).GetType.ToString = "System.Int32" Or _
-            Hodnota(i).GetType.ToString = "System.Single" Or _
-            Hodnota(i).GetType.ToString = "System.Int16" Or _
-            Hodnota(i).GetType.ToString = "System.Int64" Or _
-            Hodnota(i).GetType.ToString = "System.Double" Then
+            If Hodnota(i)?.GetType.ToString = "System.Int32" Or _
+            Hodnota(i)?.GetType.ToString = "System.Single" Or _
+            Hodnota(i)?.GetType.ToString = "System.Int16" Or _
+            Hodnota(i)?.GetType.ToString = "System.Int64" Or _
+            Hodnota(i)?.GetType.ToString = "System.Double" Then
 
                 ' u číselných datových typů
                 Str(i) = VB.Str(Hodnota(i))
@@ -131,13 +135,16 @@ Public Class MojePripojení
         ' Naplˆnme pˆíkaz SQL pomocí spojení
         Prikaz = New OleDb.OleDbCommand(SQL, Spoj)
         For i = 0 To s - 1
-            Prikaz.Parameters.AddWithValue("?", Hodnota(i))
+            Prikaz.Parameters.AddWithValue("?", If(Hodnota(i), DBNull.Value))
         Next
         ' Otevˆeme spojení dotazem
         Prikaz.Connection.Open()
-        Prikaz.ExecuteNonQuery()
-        'Spojení uzavˆeme
-        Spoj.Close()
+        Try
+            Prikaz.ExecuteNonQuery()
+        Finally
+            'Spojení uzavˆeme
+            Spoj.Close()
+        End Try
 
     End Sub
 
@@ -169,9 +176,12 @@ Public Class MojePripojení
         Prikaz = New OleDb.OleDbCommand(SQL, Spoj)
         ' Otevˆeme spojení dotazem
         Prikaz.Connection.Open()
-        Prikaz.ExecuteNonQuery()
-        'Spojení uzavˆeme
-        Spoj.Close()
+        Try
+            Prikaz.ExecuteNonQuery()
+        Finally
+            'Spojení uzavˆeme
+            Spoj.Close()
+        End Try
     End Sub
 
     ' Update ...
@@ -200,9 +210,12 @@ Public Class MojePripojení
         Prikaz = New OleDb.OleDbCommand(SQL, Spoj)
         ' Otevˆeme spojení dotazem
         Prikaz.Connection.Open()
-        Prikaz.ExecuteNonQuery()
-        'Spojení uzavˆeme
-        Spoj.Close()
+        Try
+            Prikaz.ExecuteNonQuery()
+        Finally
+            'Spojení uzavˆeme
+            Spoj.Close()
+        End Try
 
     End Sub
 
@@ -234,9 +247,12 @@ Public Class MojePripojení
         Prikaz = New OleDb.OleDbCommand(SQL, Spoj)
         ' Otevˆeme spojení dotazem
         Prikaz.Connection.Open()
-        Prikaz.ExecuteNonQuery()
-        'Spojení uzavˆeme
-        Spoj.Close()
+        Try
+            Prikaz.ExecuteNonQuery()
+        Finally
+            'Spojení uzavˆeme
+            Spoj.Close()
+        End Try
     End Sub
 
     '*******************************
@@ -272,15 +288,18 @@ Public Class MojePripojení
 
         Dim cyklus As Integer
 
-        ' Projede všechny tabulky v DB
-        For cyklus = 0 To JmenoDb.TableDefs.Count - 1
-            ' Pokud tabulka začíná s MSys....., přeskočí ji
-            If Not JmenoDb.TableDefs(cyklus).Name.StartsWith("MSys") Then
-                Tabulky.Add(JmenoDb.TableDefs(cyklus).Name)
-            End If
-        Next
-        ' Uvolní proměnné
-        JmenoDb.Close()
+        Try
+            ' Projede všechny tabulky v DB
+            For cyklus = 0 To JmenoDb.TableDefs.Count - 1
+                ' Pokud tabulka začíná s MSys....., přeskočí ji
+                If Not JmenoDb.TableDefs(cyklus).Name.StartsWith("MSys") Then
+                    Tabulky.Add(JmenoDb.TableDefs(cyklus).Name)
+                End If
+            Next
+        Finally
+            ' Uvolní proměnné
+            JmenoDb.Close()
+        End Try
         JmenoDb = Nothing
         db = Nothing
 

@@ -18,7 +18,9 @@ Namespace Global.System.Data.OleDb
             Me.ConnectionString = connectionString
         End Sub
 
+        ' As the provider, an open connection cannot be opened again.
         Public Sub Open()
+            If Sqlite IsNot Nothing AndAlso Sqlite.State = ConnectionState.Open Then Throw New InvalidOperationException("The connection is already open.")
             Dim zdroj As String = ""
             For Each cast As String In ConnectionString.Split(";"c)
                 If cast.Trim.StartsWith("Data Source=", StringComparison.OrdinalIgnoreCase) Then zdroj = cast.Trim.Substring(12)
