@@ -581,14 +581,16 @@ Public Class Form1
         Button29.Top = x1 + 20
         Button29.Left = x + 2
         Dim a As New System.Drawing.Pen(a1, 2)
+        Dim g As System.Drawing.Graphics = Me.CreateGraphics
         Dim v As Single = 1
         While v <= 20
 
-            Me.CreateGraphics.DrawEllipse(a, x, x1, v / 2, v)
+            g.DrawEllipse(a, x, x1, v / 2, v)
             v = v + 1
 
         End While
         a.Dispose()
+        g.Dispose()
         Button29.Visible = True
     End Sub
     ''' <summary>
@@ -598,14 +600,16 @@ Public Class Form1
         Dim x As Integer = 520
         Dim x1 As Integer = 352
         Dim a As New System.Drawing.Pen(BackColor, 2)
+        Dim g As System.Drawing.Graphics = Me.CreateGraphics
         Dim v As Single = 1
         While v <= 20
 
-            Me.CreateGraphics.DrawEllipse(a, x, x1, v / 2, v)
+            g.DrawEllipse(a, x, x1, v / 2, v)
             v = v + 1
 
         End While
         a.Dispose()
+        g.Dispose()
         Button29.Visible = False
     End Sub
     Private Sub Zapis()

@@ -1,7 +1,7 @@
 Public Class Form3
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        If TextBox1.Text = Trim("povolani987") Then
+        If TextBox1.Text = Trim(My.Settings.Heslo) Then
             Dim frm As New Form1
             frm.Show()
             GoTo 1

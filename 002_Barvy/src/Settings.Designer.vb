@@ -21,6 +21,15 @@ Partial Friend NotInheritable Class MySettings
             Return CType(Me("Barvy_cz_quavitec_ped_boss_Service1"),String)
         End Get
     End Property
+    
+    <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Configuration.DefaultSettingValueAttribute("povolani987")>  _
+    Public ReadOnly Property Heslo() As String
+        Get
+            Return CType(Me("Heslo"),String)
+        End Get
+    End Property
 End Class
 
 Namespace My
