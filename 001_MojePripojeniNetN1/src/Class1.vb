@@ -129,20 +129,18 @@ Public Class MojePripojení
 
         LineSQL = LineSQL.Substring(0, LineSQL.Length - 1) & " );"
 
-        Dim SQL As String
         Dim Prikaz As System.Data.OleDb.OleDbCommand
-        SQL = LineSQL
-        ' Naplˆnme pˆíkaz SQL pomocí spojení
-        Prikaz = New OleDb.OleDbCommand(SQL, Spoj)
+        ' Naplňme příkaz SQL pomocí spojení
+        Prikaz = New OleDb.OleDbCommand(LineSQL, Spoj)
         For i = 0 To s - 1
             Prikaz.Parameters.AddWithValue("?", If(Hodnota(i), DBNull.Value))
         Next
-        ' Otevˆeme spojení dotazem
+        ' Otevřeme spojení dotazem
         Prikaz.Connection.Open()
         Try
             Prikaz.ExecuteNonQuery()
         Finally
-            'Spojení uzavˆeme
+            'Spojení uzavřeme
             Spoj.Close()
         End Try
 
@@ -172,14 +170,14 @@ Public Class MojePripojení
 
         Dim Prikaz As System.Data.OleDb.OleDbCommand
 
-        ' Naplˆnme pˆíkaz SQL pomocí spojení
+        ' Naplňme příkaz SQL pomocí spojení
         Prikaz = New OleDb.OleDbCommand(SQL, Spoj)
-        ' Otevˆeme spojení dotazem
+        ' Otevřeme spojení dotazem
         Prikaz.Connection.Open()
         Try
             Prikaz.ExecuteNonQuery()
         Finally
-            'Spojení uzavˆeme
+            'Spojení uzavřeme
             Spoj.Close()
         End Try
     End Sub
@@ -206,14 +204,14 @@ Public Class MojePripojení
         Dim SQL As String = "DELETE " & Tabulka1 & ".* FROM " & Tabulka1 & " ;"
         Dim Prikaz As System.Data.OleDb.OleDbCommand
 
-        ' Naplˆnme pˆíkaz SQL pomocí spojení
+        ' Naplňme příkaz SQL pomocí spojení
         Prikaz = New OleDb.OleDbCommand(SQL, Spoj)
-        ' Otevˆeme spojení dotazem
+        ' Otevřeme spojení dotazem
         Prikaz.Connection.Open()
         Try
             Prikaz.ExecuteNonQuery()
         Finally
-            'Spojení uzavˆeme
+            'Spojení uzavřeme
             Spoj.Close()
         End Try
 
@@ -243,14 +241,14 @@ Public Class MojePripojení
         Dim SQL As String = "Drop table " & Tabulka1 & ";"
         Dim Prikaz As System.Data.OleDb.OleDbCommand
 
-        ' Naplˆnme pˆíkaz SQL pomocí spojení
+        ' Naplňme příkaz SQL pomocí spojení
         Prikaz = New OleDb.OleDbCommand(SQL, Spoj)
-        ' Otevˆeme spojení dotazem
+        ' Otevřeme spojení dotazem
         Prikaz.Connection.Open()
         Try
             Prikaz.ExecuteNonQuery()
         Finally
-            'Spojení uzavˆeme
+            'Spojení uzavřeme
             Spoj.Close()
         End Try
     End Sub
