@@ -41,7 +41,7 @@ Public Class Form1
         Knof.Add(Button31)
         Knof.Add(Button34)
         Knof.Add(Button36)
-        Dim i, j, mp As Byte
+        Dim i, mp As Byte
         ot = 0
         ot1 = 0
         ' A height of 368 shows only the word stage. The ranking controls below appear when the
@@ -68,16 +68,15 @@ Public Class Form1
         i = 1
         ' Counts are held in Byte, so the table must have 1 to 255 rows. With no rows, Count - 1
         ' below converts -1 to Byte and throws OverflowException.
-        mp = CType(k.Tables(0).Rows.Count(), Byte)
+        mp = k.Tables(0).Rows.Count()
         While i <= mp
-            j = CType(k.Tables(0).Rows.Count() - i, Byte)
             ' i starts at 1, so row i - 1 is written. Only the first column of each row is used,
             ' as the word text.
             PoleBarev(i - 1, 0).k3 = CType(k.Tables(0).Rows(i - 1).Item(0), String)
-            i = CType(i + 1, Byte)
+            i = i + 1
         End While
         ' Pocet_radku is the index of the last loaded row (count minus one), not the count.
-        Pocet_radku = CType(k.Tables(0).Rows.Count() - 1, Byte)
+        Pocet_radku = k.Tables(0).Rows.Count() - 1
         pocetr = Pocet_radku
         Zapis()
     End Sub
@@ -230,7 +229,7 @@ Public Class Form1
         dtMujDatasource.Columns.Add("Výsledek")
         Dim row1 As DataRow
         Dim n, i, k As Byte
-        For n = 0 To CType(pocetr - 1, Byte)
+        For n = 0 To pocetr - 1
             row1 = dtMujDatasource.NewRow
             dtMujDatasource.Rows.Add(row1)
             dtMujDatasource.Rows(n)(0) = PoleBarev(n, 0).k3
@@ -242,7 +241,7 @@ Public Class Form1
         ' Scores each word. The three colours picked for it are looked up in the ranking, their
         ' places 1 to 8 are summed, and their signs are joined. Places 1, 5 and 8 give 14 and
         ' "+--", which is shown as "-+  14" because Str puts a space before positive numbers.
-        For n = 0 To CType(pocetr - 1, Byte)
+        For n = 0 To pocetr - 1
             ss = ""
             ss1 = ""
             pocet = 0
@@ -257,10 +256,10 @@ Public Class Form1
                         PoleBarev(i, n).k1 = PoradiBarev(k).k1
                         PoleBarev(i, n).k2 = PoradiBarev(k).k2
                     End If
-                    k = CType(k + 1, Byte)
+                    k = k + 1
                 End While
                 ss = ss & PoleBarev(i, n).k2
-                pocet = CType(pocet + PoleBarev(i, n).k1, Byte)
+                pocet = pocet + PoleBarev(i, n).k1
             Next
             Call Vyhodnoceni(ss, ss1)
             dtMujDatasource.Rows(n)(1) = ss1 + " " + Str(pocet)
@@ -281,7 +280,6 @@ Public Class Form1
         If Test1 Is Button13 Then
             a = Button26.BackColor
         End If
-        Dim s2(11) As Byte
         akce = False
         Dim i As Integer = 0
         While i <= 7
@@ -324,11 +322,10 @@ Public Class Form1
         Dim Form11 As New Form2()
         Dim i As Byte
         Dim p, m As Byte
-        Dim s1 As String = "                                            "
         Dim s2 As String = " "
         Form11.Show()
         Form11.RichTextBox1.AppendText("Jméno: " + (InputBox("Napiš jméno!")))
-        For i = 0 To CType(Pocet_radku - 1, Byte)
+        For i = 0 To Pocet_radku - 1
             ' Pads each word with dots to a fixed width. p + 1 dots plus two spaces make word and
             ' padding 53 characters, so a 10-letter word gets 41 dots. A word longer than 50
             ' characters makes p negative, and the Byte assignment throws.
@@ -354,7 +351,6 @@ Public Class Form1
     Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
         Dim b As Integer
         Dim a3 As cz.quavitec.ped.boss.Service1 = New cz.quavitec.ped.boss.Service1()
-        Dim dsData As DataSet = New DataSet()
         Dim j As Integer
         Dim s1 As String = (InputBox("Napiš své jméno"))
         Dim s(4) As String
@@ -374,9 +370,9 @@ Public Class Form1
         s1 = s1.Substring(0, s1.Length - 1) & ");"
         System.Diagnostics.Debug.Write(s1)
         a3.VlozRadek1(cesta + "vysledky.mdb", s1)
-        j = CType(MsgBox("Řadek byl vložen přejete si program ukončit", MsgBoxStyle.YesNo), Integer)
-        ' 6 is the Yes answer of MsgBox. End stops the program at once.
-        If j = 6 Then
+        j = MsgBox("Řadek byl vložen přejete si program ukončit", MsgBoxStyle.YesNo)
+        ' End stops the program at once.
+        If j = MsgBoxResult.Yes Then
             End
         End If
     End Sub
@@ -400,11 +396,11 @@ Public Class Form1
             ' row (red is 1 in both). Doplneni links the two stages only through this code.
             PoleBarev(ot1, ot).k = 2
             Button37.Visible = False
-            ot1 = CType(ot1 + 1, Byte)
+            ot1 = ot1 + 1
             If ot1 = 3 Then
                 Call Otoc()
                 ot1 = 0
-                ot = CType(ot + 1, Byte)
+                ot = ot + 1
                 Call Zapis()
                 Call Objev()
             End If
@@ -423,11 +419,11 @@ Public Class Form1
         If ot1 < 3 Then
             PoleBarev(ot1, ot).k = 1
             Button28.Visible = False
-            ot1 = CType(ot1 + 1, Byte)
+            ot1 = ot1 + 1
             If ot1 = 3 Then
                 Call Otoc()
                 ot1 = 0
-                ot = CType(ot + 1, Byte)
+                ot = ot + 1
                 Call Zapis()
                 Call Objev()
             End If
@@ -444,11 +440,11 @@ Public Class Form1
         If ot1 < 3 Then
             PoleBarev(ot1, ot).k = 6
             Button32.Visible = False
-            ot1 = CType(ot1 + 1, Byte)
+            ot1 = ot1 + 1
             If ot1 = 3 Then
                 Call Otoc()
                 ot1 = 0
-                ot = CType(ot + 1, Byte)
+                ot = ot + 1
                 Call Zapis()
                 Call Objev()
             End If
@@ -465,11 +461,11 @@ Public Class Form1
         If ot1 < 3 Then
             PoleBarev(ot1, ot).k = 4
             Button36.Visible = False
-            ot1 = CType(ot1 + 1, Byte)
+            ot1 = ot1 + 1
             If ot1 = 3 Then
                 Call Otoc()
                 ot1 = 0
-                ot = CType(ot + 1, Byte)
+                ot = ot + 1
                 Call Zapis()
                 Call Objev()
             End If
@@ -486,11 +482,11 @@ Public Class Form1
         If ot1 < 3 Then
             PoleBarev(ot1, ot).k = 8
             Button34.Visible = False
-            ot1 = CType(ot1 + 1, Byte)
+            ot1 = ot1 + 1
             If ot1 = 3 Then
                 Call Otoc()
                 ot1 = 0
-                ot = CType(ot + 1, Byte)
+                ot = ot + 1
                 Call Zapis()
                 Call Objev()
             End If
@@ -507,11 +503,11 @@ Public Class Form1
         If ot1 < 3 Then
             PoleBarev(ot1, ot).k = 3
             Button31.Visible = False
-            ot1 = CType(ot1 + 1, Byte)
+            ot1 = ot1 + 1
             If ot1 = 3 Then
                 Call Otoc()
                 ot1 = 0
-                ot = CType(ot + 1, Byte)
+                ot = ot + 1
                 Call Zapis()
                 Call Objev()
             End If
@@ -528,11 +524,11 @@ Public Class Form1
         If ot1 < 3 Then
             PoleBarev(ot1, ot).k = 5
             Button33.Visible = False
-            ot1 = CType(ot1 + 1, Byte)
+            ot1 = ot1 + 1
             If ot1 = 3 Then
                 Call Otoc()
                 ot1 = 0
-                ot = CType(ot + 1, Byte)
+                ot = ot + 1
                 Call Zapis()
                 Call Objev()
             End If
@@ -549,11 +545,11 @@ Public Class Form1
         If ot1 < 3 Then
             PoleBarev(ot1, ot).k = 7
             Button35.Visible = False
-            ot1 = CType(ot1 + 1, Byte)
+            ot1 = ot1 + 1
             If ot1 = 3 Then
                 Call Otoc()
                 ot1 = 0
-                ot = CType(ot + 1, Byte)
+                ot = ot + 1
                 Call Zapis()
                 Call Objev()
             End If
@@ -566,7 +562,7 @@ Public Class Form1
         ' Knof is a Visual Basic Collection, which is indexed from 1.
         For Each ob1 In Knof
             Knof.Item(b1).Visible = True
-            b1 = CType(b1 + 1, Byte)
+            b1 = b1 + 1
         Next
 
     End Sub
@@ -625,7 +621,7 @@ Public Class Form1
     ''' overwritten before Button32 takes it.
     ''' </summary>
     Private Sub Otoc()
-        Dim p As Object = Button28.Location
+        Dim p As System.Drawing.Point = Button28.Location
         Call Objev()
         Button35.Visible = False
         Button28.Location = Button35.Location
@@ -648,7 +644,7 @@ Public Class Form1
         Button32.Visible = False
         Button36.Location = Button32.Location
         Button36.Visible = True
-        Button32.Location = CType(p, System.Drawing.Point)
+        Button32.Location = p
         Button32.Visible = True
     End Sub
 
