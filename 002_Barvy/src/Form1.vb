@@ -20,7 +20,7 @@ Public Class Form1
 
     End Sub
 
-    Dim k As New DataSet()
+    Dim dsSlova As New DataSet()
     Dim pocetr As Byte
     Dim Knof As New Microsoft.VisualBasic.Collection
     Dim slova As New Microsoft.VisualBasic.Collection
@@ -59,24 +59,24 @@ Public Class Form1
         vTest = "Test3"
 
         ' spojení s databází per. Access
-        Dim a1 As cz.quavitec.ped.boss.Service1 = _
+        Dim sluzba As cz.quavitec.ped.boss.Service1 = _
             New cz.quavitec.ped.boss.Service1()
         Dim strSQL As String = "SELECT * FROM " + vTest + ";"
-        ' Rows are read from k.Tables(0) right after this call, so it must leave at least one
-        ' table in k.
-        a1.spojení(cesta + "Barvy.mdb", strSQL, k)
+        ' Rows are read from dsSlova.Tables(0) right after this call, so it must leave at least one
+        ' table in dsSlova.
+        sluzba.spojení(cesta + "Barvy.mdb", strSQL, dsSlova)
         i = 1
         ' Counts are held in Byte, so the table must have 1 to 255 rows. With no rows, Count - 1
         ' below converts -1 to Byte and throws OverflowException.
-        mp = k.Tables(0).Rows.Count()
+        mp = dsSlova.Tables(0).Rows.Count()
         While i <= mp
             ' i starts at 1, so row i - 1 is written. Only the first column of each row is used,
             ' as the word text.
-            PoleBarev(i - 1, 0).k3 = CType(k.Tables(0).Rows(i - 1).Item(0), String)
+            PoleBarev(i - 1, 0).k3 = CType(dsSlova.Tables(0).Rows(i - 1).Item(0), String)
             i = i + 1
         End While
         ' Pocet_radku is the index of the last loaded row (count minus one), not the count.
-        Pocet_radku = k.Tables(0).Rows.Count() - 1
+        Pocet_radku = dsSlova.Tables(0).Rows.Count() - 1
         pocetr = Pocet_radku
         Zapis()
     End Sub
@@ -319,12 +319,12 @@ Public Class Form1
     End Sub
 
     Private Sub Button27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button27.Click
-        Dim Form11 As New Form2()
+        Dim frm As New Form2()
         Dim i As Byte
         Dim p, m As Byte
         Dim s2 As String = " "
-        Form11.Show()
-        Form11.RichTextBox1.AppendText("Jméno: " + (InputBox("Napiš jméno!")))
+        frm.Show()
+        frm.RichTextBox1.AppendText("Jméno: " + (InputBox("Napiš jméno!")))
         For i = 0 To Pocet_radku - 1
             ' Pads each word with dots to a fixed width. p + 1 dots plus two spaces make word and
             ' padding 53 characters, so a 10-letter word gets 41 dots. A word longer than 50
@@ -340,7 +340,7 @@ Public Class Form1
             System.Diagnostics.Debug.Write(p.ToString + " ")
             ' The result is read from the grid cell, so evaluation must have filled the grid
             ' before printing.
-            Form11.RichTextBox1.AppendText(vbCrLf + PoleBarev(i, 0).k3 + s2 + Trim(CType(DataGrid1.Item(i, 1), String)))
+            frm.RichTextBox1.AppendText(vbCrLf + PoleBarev(i, 0).k3 + s2 + Trim(CType(DataGrid1.Item(i, 1), String)))
         Next
     End Sub
 
@@ -350,7 +350,7 @@ Public Class Form1
 
     Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
         Dim b As Integer
-        Dim a3 As cz.quavitec.ped.boss.Service1 = New cz.quavitec.ped.boss.Service1()
+        Dim sluzba As cz.quavitec.ped.boss.Service1 = New cz.quavitec.ped.boss.Service1()
         Dim j As Integer
         Dim s1 As String = (InputBox("Napiš své jméno"))
         Dim s(4) As String
@@ -369,7 +369,7 @@ Public Class Form1
         ' match the table: the name first, then one value per word in load order.
         s1 = s1.Substring(0, s1.Length - 1) & ");"
         System.Diagnostics.Debug.Write(s1)
-        a3.VlozRadek1(cesta + "vysledky.mdb", s1)
+        sluzba.VlozRadek1(cesta + "vysledky.mdb", s1)
         j = MsgBox("Řadek byl vložen přejete si program ukončit", MsgBoxStyle.YesNo)
         ' End stops the program at once.
         If j = MsgBoxResult.Yes Then
@@ -570,22 +570,22 @@ Public Class Form1
     ''' Draws a small marker of the chosen colour at a fixed spot and shows Button29 under it.
     ''' Drawing through CreateGraphics is not kept, so any repaint of the form erases it.
     ''' </summary>
-    Private Sub Stetec(ByVal a1 As System.Drawing.Color)
+    Private Sub Stetec(ByVal barvaZnacky As System.Drawing.Color)
         Stetec1()
         Dim x As Integer = 520
         Dim x1 As Integer = 352
         Button29.Top = x1 + 20
         Button29.Left = x + 2
-        Dim a As New System.Drawing.Pen(a1, 2)
+        Dim pero As New System.Drawing.Pen(barvaZnacky, 2)
         Dim g As System.Drawing.Graphics = Me.CreateGraphics
         Dim v As Single = 1
         While v <= 20
 
-            g.DrawEllipse(a, x, x1, v / 2, v)
+            g.DrawEllipse(pero, x, x1, v / 2, v)
             v = v + 1
 
         End While
-        a.Dispose()
+        pero.Dispose()
         g.Dispose()
         Button29.Visible = True
     End Sub
@@ -595,16 +595,16 @@ Public Class Form1
     Private Sub Stetec1()
         Dim x As Integer = 520
         Dim x1 As Integer = 352
-        Dim a As New System.Drawing.Pen(BackColor, 2)
+        Dim pero As New System.Drawing.Pen(BackColor, 2)
         Dim g As System.Drawing.Graphics = Me.CreateGraphics
         Dim v As Single = 1
         While v <= 20
 
-            g.DrawEllipse(a, x, x1, v / 2, v)
+            g.DrawEllipse(pero, x, x1, v / 2, v)
             v = v + 1
 
         End While
-        a.Dispose()
+        pero.Dispose()
         g.Dispose()
         Button29.Visible = False
     End Sub
