@@ -36,10 +36,10 @@ Public Class Form1
         Knof.Add(Button28)
         Knof.Add(Button37)
         Knof.Add(Button35)
-        Knof.Add(Button37)
+        Knof.Add(Button33)
         Knof.Add(Button34)
         Knof.Add(Button31)
-        Knof.Add(Button34)
+        Knof.Add(Button32)
         Knof.Add(Button36)
         Dim i, mp As Byte
         ot = 0
